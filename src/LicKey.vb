@@ -1,0 +1,2 @@
+Public Class LicKey
+End Class
