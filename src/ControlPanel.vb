@@ -61,6 +61,7 @@ Public Class ControlPanel
         Dim request As HttpWebRequest = WebRequest.Create(url)
         Dim httpCookies As CookieContainer = New CookieContainer
         Dim myProxy As New WebProxy
+        If ProxyFullAddress.Length > 1 Then myProxy.Address = New Uri("http://" & ProxyFullAddress)
         With myProxy
             .UseDefaultCredentials = True
         End With
@@ -86,16 +87,16 @@ Public Class ControlPanel
         Dim requestBytes As Byte() = New UTF8Encoding().GetBytes(loginRequest)
         request.ContentLength = requestBytes.Length
 
-        ' We simply send the request to the server encoded in UTF-8 (standard encoding)
-        Dim requestStream As Stream = request.GetRequestStream()
-        requestStream.Write(requestBytes, 0, requestBytes.Length)
-        requestStream.Close()
-
         ' The response is where the magic is. Here we receive the response and fill the cookie jar with the cookies from the response. We also make some copies of the response for later reference.
         Dim startCookiesResponse As HttpWebResponse
         Dim httpCookiesResponse As HttpWebResponse
 
         Try
+            ' We simply send the request to the server encoded in UTF-8 (standard encoding)
+            Dim requestStream As Stream = request.GetRequestStream()
+            requestStream.Write(requestBytes, 0, requestBytes.Length)
+            requestStream.Close()
+
             startCookiesResponse = request.GetResponse()
         Catch ex As Exception
             LoggedInToMELMERIO = False
@@ -107,6 +108,7 @@ Public Class ControlPanel
         ' This request is essentially supplying the cookies sent by the server earlier in order to fake an authentication session from the script.
         Dim httpRequest As HttpWebRequest = WebRequest.Create(domain)
         Dim myProxy1 As New WebProxy
+        If ProxyFullAddress.Length > 1 Then myProxy1.Address = New Uri("http://" & ProxyFullAddress)
         httpRequest.Proxy = myProxy1
         httpRequest.UseDefaultCredentials = True
 
@@ -115,6 +117,7 @@ Public Class ControlPanel
 
         httpRequest.CookieContainer = New CookieContainer()
         httpRequest.CookieContainer.Add(startCookiesResponse.Cookies)
+        startCookiesResponse.Close()
         httpRequest.UserAgent = "Mozilla/5.0 (Windows NT 6.1; WOW64; rv:2.0b6pre) Gecko/20100903 Firefox/4.0b6pre"
         httpRequest.KeepAlive = True
         ' The final response is where it all ends.
@@ -207,6 +210,7 @@ Public Class ControlPanel
         Dim webClient2 As New WebClient()
 
         Dim myProxy As New WebProxy
+        If ProxyFullAddress.Length > 1 Then myProxy.Address = New Uri("http://" & ProxyFullAddress)
         webClient2.Proxy = myProxy
         webClient2.UseDefaultCredentials = True
 
@@ -328,10 +332,11 @@ Public Class ControlPanel
             Dim webClient2 As New WebClient()
 
             Dim myProxy As New WebProxy
+            If ProxyFullAddress.Length > 1 Then myProxy.Address = New Uri("http://" & ProxyFullAddress)
             webClient2.Proxy = myProxy
             webClient2.UseDefaultCredentials = True
 
-            AvailableVersion = New StreamReader(webClient2.OpenRead(url)).ReadToEnd()
+            AvailableVersion = webClient2.DownloadString(url)
             UpdateCheckFailed = False
         Catch ex As Exception
             UpdateCheckFailed = True
