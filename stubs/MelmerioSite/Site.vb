@@ -51,7 +51,7 @@ Public Module Site
             Dim cookie = request.Cookies("melmerio_session")
             Dim user As String = Nothing
             SyncLock Sessions
-                If cookie Is Nothing OrElse Not Sessions.TryGetValue(cookie.Value, user) Then user = Nothing
+                If cookie IsNot Nothing Then Sessions.TryGetValue(cookie.Value, user)
             End SyncLock
             body = Encoding.UTF8.GetBytes(If(user Is Nothing, "<html><body>ERROR: you are not signed in.</body></html>",
                                              "<html><body>Signed in as " & WebUtility.HtmlEncode(user) & "</body></html>"))
@@ -61,7 +61,7 @@ Public Module Site
             ZipFile.CreateFromDirectory(Path.Combine(Folder, "tools"), zip)
             body = File.ReadAllBytes(zip)
             File.Delete(zip)
-        ElseIf name <> "" AndAlso Path.GetFileName(name) = name AndAlso File.Exists(Path.Combine(Folder, "files", name)) Then
+        ElseIf Path.GetFileName(name) = name AndAlso File.Exists(Path.Combine(Folder, "files", name)) Then
             body = File.ReadAllBytes(Path.Combine(Folder, "files", name))
         Else
             context.Response.StatusCode = 404
