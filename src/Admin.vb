@@ -29,6 +29,7 @@ Public Class Admin
         My.Settings.CurrentVersionInstalled = ""
         My.Settings.ProxyAddress = ""
         My.Settings.ProxyPort = ""
+        ControlPanel.ProxyFullAddress = ""
 
         'Saves the application settings
         My.Settings.Save()
@@ -55,8 +56,8 @@ Public Class Admin
 
     Private Sub BtnSetProxy_Click(sender As Object, e As EventArgs) Handles BtnSetProxy.Click
         ' InStr returns the dot's position, or 0 if there is none, and a nonzero value counts as
-        ' True. Only the presence of a dot is checked.
-        If InStr(txtIPAddress.Text, ".") Then
+        ' True. The address must hold a dot and, with the port, make a valid proxy address.
+        If InStr(txtIPAddress.Text, ".") AndAlso Uri.TryCreate("http://" & txtIPAddress.Text & ":" & txtProxyPort.Text, UriKind.Absolute, Nothing) Then
             'Saves proxy settings
             My.Settings.ProxyAddress = txtIPAddress.Text
             My.Settings.ProxyPort = txtProxyPort.Text
@@ -72,7 +73,7 @@ Public Class Admin
             My.Settings.Save()
             MsgBox("Proxy Settings Saved.")
         Else
-            MsgBox("Invalid IP Address.")
+            MsgBox("Invalid IP Address or Port.")
         End If
 
     End Sub

@@ -57,7 +57,7 @@ Public Class ControlPanel
         logincookie = New CookieContainer()
 
         ' The first request is there to get the initial test cookie and token.
-        Dim url As String = domain + "/xmlrpc.php"
+        Dim url As String = domain + "/wp-login.php"
         Dim request As HttpWebRequest = WebRequest.Create(url)
         Dim httpCookies As CookieContainer = New CookieContainer
         Dim myProxy As New WebProxy
@@ -78,8 +78,8 @@ Public Class ControlPanel
 
         ' Here we create the final login request to be sent.
         ' We suply the credentials manually here and send them to the server.
-        Dim loginRequest As String = "log=" + My.Settings.Username + "&" + _
-                                     "pwd=" + My.Settings.Password + "&" + _
+        Dim loginRequest As String = "log=" + WebUtility.UrlEncode(My.Settings.Username) + "&" + _
+                                     "pwd=" + WebUtility.UrlEncode(My.Settings.Password) + "&" + _
                                      "wp-submit=Log+In&" + _
                                      "redirect_to=" + domain + "/wp-admin&" + _
                                      "testcookie=1"
@@ -117,12 +117,20 @@ Public Class ControlPanel
 
         httpRequest.CookieContainer = New CookieContainer()
         httpRequest.CookieContainer.Add(startCookiesResponse.Cookies)
+        ' WordPress redirects a sign-in that it accepts, and shows a refused one its sign-in page again.
+        Dim signInAccepted As Boolean = startCookiesResponse.StatusCode = HttpStatusCode.Found
         startCookiesResponse.Close()
         httpRequest.UserAgent = "Mozilla/5.0 (Windows NT 6.1; WOW64; rv:2.0b6pre) Gecko/20100903 Firefox/4.0b6pre"
         httpRequest.KeepAlive = True
         ' The final response is where it all ends.
 
-        httpCookiesResponse = httpRequest.GetResponse()
+        Try
+            httpCookiesResponse = httpRequest.GetResponse()
+        Catch ex As Exception
+            LoggedInToMELMERIO = False
+            MsgBox("Login Failed. Reason: Connection or Proxy Error")
+            Exit Sub
+        End Try
 
         ' In the final response, the authenticated cookies are then added to the original cookie jar.
         logincookie = httpRequest.CookieContainer
@@ -135,8 +143,8 @@ Public Class ControlPanel
 
         Me.Refresh()
 
-        'If login fails, this message is returned within the webpage
-        If responseText.Contains("ERROR") Then
+        'If login fails, the sign-in is not redirected, or this message is returned within the webpage
+        If Not signInAccepted Or responseText.Contains("ERROR") Then
             LoggedInToMELMERIO = False
         Else
             ' This is where further actions/functions can be called based on whether you have successfully logged in.
@@ -188,7 +196,7 @@ Public Class ControlPanel
 
         CheckLatestAvailableVersion()
         CheckLogin()
-        If My.Settings.CurrentVersionInstalled = AvailableVersion Then
+        If My.Settings.CurrentVersionInstalled = AvailableVersion And UpdateCheckFailed = False Then
             MsgBox("You have the latest version installed.")
         ElseIf LoggedInToMELMERIO = True Then
             InstallTools()
@@ -368,7 +376,7 @@ Public Class ControlPanel
     Public Sub IsThereAnUpdate()
         CheckLatestAvailableVersion()
 
-        If AvailableVersion = My.Settings.CurrentVersionInstalled Then
+        If AvailableVersion = My.Settings.CurrentVersionInstalled And UpdateCheckFailed = False Then
             btnInstall.Enabled = False
             btnInstall.Text = "No Updates available"
             UpdateIsAvailable = False
@@ -455,26 +463,34 @@ Public Class ControlPanel
         ButtonPressed = MsgBox("Are you sure you want to uninstall?", 1, "Uninstall MELMERIO Tools")
         If ButtonPressed = vbOK Then
             DisableAllButtons()
+            Dim UninstallFailed As Boolean = False
 
             'Delete Directory
             Try
                 Directory.Delete("C:\MELMERIO Tools", True)
                 My.Settings.CurrentVersionInstalled = ""
                 My.Settings.Save()
+            Catch ex As DirectoryNotFoundException
             Catch ex As Exception
-
+                UninstallFailed = True
             End Try
 
             'Delete file and finish installation
             Try
                 My.Computer.FileSystem.DeleteFile("C:\Users\" + Environment.UserName + "\AppData\Local\Microsoft\Office\Excel.officeUI")
+            Catch ex As FileNotFoundException
             Catch ex As Exception
+                UninstallFailed = True
             End Try
 
             EnableAllButtons()
             IsThereAnUpdate()
             CheckLogin()
-            MsgBox("Uninstall complete")
+            If UninstallFailed Then
+                MsgBox("Uninstall failed: some MELMERIO Tools files could not be removed")
+            Else
+                MsgBox("Uninstall complete")
+            End If
         End If
     End Sub
 End Class

@@ -1,12 +1,11 @@
 ' Stand-in for the MELMERIO site (http://www.melmerio.example), which cannot be reached here.
 ' It answers the requests that the program sends to it as a proxy (its Custom Proxy setting):
-' sign-in against site/accounts.txt, the version and Excel.officeUI files of site/files, and
-' ObraVel.zip, made from the folder site/tools when asked.
+' sign-in at wp-login.php against site/accounts.txt, the version and Excel.officeUI files of
+' site/files, and ObraVel.zip, made from the folder site/tools when asked.
 Imports System.IO.Compression
 
 Public Module Site
     Private ReadOnly Folder As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "site")
-    Private ReadOnly Sessions As New Dictionary(Of String, String)
 
     Sub Main(args As String())
         Start(CInt(args(0)))
@@ -36,25 +35,19 @@ Public Module Site
         Dim request = context.Request
         Dim name = request.Url.AbsolutePath.TrimStart("/"c)
         Dim body As Byte() = Nothing
-        If request.HttpMethod = "POST" AndAlso name = "xmlrpc.php" Then
+        If request.HttpMethod = "POST" AndAlso name = "wp-login.php" Then
             Dim form = ReadForm(New StreamReader(request.InputStream).ReadToEnd())
             If form.ContainsKey("log") AndAlso form.ContainsKey("pwd") AndAlso
                File.ReadAllLines(Path.Combine(Folder, "accounts.txt")).Contains(form("log") & ":" & form("pwd")) Then
-                Dim session = Guid.NewGuid().ToString("N")
-                SyncLock Sessions
-                    Sessions(session) = form("log")
-                End SyncLock
-                context.Response.SetCookie(New Cookie("melmerio_session", session, "/"))
+                ' As WordPress does, an accepted sign-in gets a session cookie and a redirect.
+                context.Response.SetCookie(New Cookie("wordpress_logged_in", Guid.NewGuid().ToString("N"), "/"))
+                context.Response.Redirect("/wp-admin")
+                body = {}
+            Else
+                body = Encoding.UTF8.GetBytes("<html><body><strong>ERROR</strong>: The username or password is incorrect.</body></html>")
             End If
-            body = Encoding.UTF8.GetBytes("<html><body></body></html>")
         ElseIf name = "" Then
-            Dim cookie = request.Cookies("melmerio_session")
-            Dim user As String = Nothing
-            SyncLock Sessions
-                If cookie IsNot Nothing Then Sessions.TryGetValue(cookie.Value, user)
-            End SyncLock
-            body = Encoding.UTF8.GetBytes(If(user Is Nothing, "<html><body>ERROR: you are not signed in.</body></html>",
-                                             "<html><body>Signed in as " & WebUtility.HtmlEncode(user) & "</body></html>"))
+            body = Encoding.UTF8.GetBytes("<html><body>MELMERIO</body></html>")
         ElseIf name = "ObraVel.zip" Then
             Dim zip = Path.GetTempFileName()
             File.Delete(zip)

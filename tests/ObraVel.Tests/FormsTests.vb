@@ -42,7 +42,7 @@ Public Class FormsTests
             Assert.Equal("", MySettings.Default.ProxyAddress)
             admin.txtIPAddress.Text = "127.0.0.1"
             admin.BtnSetProxy.PerformClick()
-            Assert.Equal({"Proxy settings cleared.", "Invalid IP Address.", "Proxy Settings Saved."}, answers.Texts)
+            Assert.Equal({"Proxy settings cleared.", "Invalid IP Address or Port.", "Proxy Settings Saved."}, answers.Texts)
         End Using
         Assert.Equal("127.0.0.1:8080", Forms.ControlPanel.ProxyFullAddress)
         Assert.False(admin.txtIPAddress.Enabled)

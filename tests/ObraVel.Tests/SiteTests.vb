@@ -10,12 +10,36 @@ Public Class SiteTests
     Private Shared ReadOnly InstallFolder As String = "C:\MELMERIO Tools"
     Private Shared ReadOnly ExcelUI As String = "C:\Users\" & Environment.UserName & "\AppData\Local\Microsoft\Office\Excel.officeUI"
 
-    Private Shared Function StartSite() As Integer
+    Private Shared Function FreePort() As Integer
         Dim free As New TcpListener(IPAddress.Loopback, 0)
         free.Start()
         Dim number = CType(free.LocalEndpoint, IPEndPoint).Port
         free.Stop()
+        Return number
+    End Function
+
+    Private Shared Function StartSite() As Integer
+        Dim number = FreePort()
         MelmerioSite.Site.Start(number)
+        Return number
+    End Function
+
+    ' A site that accepts the sign-in, then answers the next request with a server error.
+    Private Shared Function FailAfterSignIn() As Integer
+        Dim number = FreePort()
+        Dim listener As New HttpListener
+        listener.Prefixes.Add("http://*:" & number & "/")
+        listener.Start()
+        Dim serving As New Threading.Thread(
+            Sub()
+                For Each status In {302, 500}
+                    Dim context = listener.GetContext()
+                    context.Response.StatusCode = status
+                    context.Response.Close()
+                Next
+                listener.Stop()
+            End Sub) With {.IsBackground = True}
+        serving.Start()
         Return number
     End Function
 
@@ -70,6 +94,15 @@ Public Class SiteTests
 
     <Fact>
     Public Sub StartWithSavedSignInSignsInAndChecksForUpdates()
+        SaveSignIn("clinic01", "melmerio01", "2.0")
+        MySettings.Default.ProxyPort = CStr(FailAfterSignIn())
+        Using answers As New MsgBoxAnswers
+            Forms.ControlPanel.Show()
+            Assert.Equal({"Login Failed. Reason: Connection or Proxy Error"}, answers.Texts)
+        End Using
+        Assert.Equal("Sign in", Forms.ControlPanel.btnLogin.Text)
+        Forms.ControlPanel.Dispose()
+
         SaveSignIn("clinic01", "melmerio01", "2.0")
         Forms.ControlPanel.Show()
         Assert.Equal("Signed in as clinic01", Forms.ControlPanel.btnLogin.Text)
