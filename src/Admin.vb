@@ -1,17 +1,17 @@
 Public Class Admin
     Public Sub DisableAllButtons()
         'Cycles each COntrol within the for and disables the button
-        For Each frm As Control In Me.Controls
-            If TypeOf frm Is Button Then
-                frm.Enabled = False
+        For Each ctrl As Control In Me.Controls
+            If TypeOf ctrl Is Button Then
+                ctrl.Enabled = False
             End If
         Next
     End Sub
     Public Sub EnableAllButtons()
         'Cycles each COntrol within the for and enables the button
-        For Each frm As Control In Me.Controls
-            If TypeOf frm Is Button Then
-                frm.Enabled = True
+        For Each ctrl As Control In Me.Controls
+            If TypeOf ctrl Is Button Then
+                ctrl.Enabled = True
             End If
         Next
     End Sub
@@ -87,7 +87,7 @@ Public Class Admin
         End If
     End Sub
 
-    Private Sub txtIPAddress_TextChanged_1(sender As Object, e As EventArgs) Handles txtIPAddress.TextChanged
+    Private Sub txtIPAddress_TextChanged(sender As Object, e As EventArgs) Handles txtIPAddress.TextChanged
 
         'Unlocks the save buttons when the length of the IP network address is longer than 4 and the proxy port has more than zero characters
         If txtIPAddress.TextLength > 4 And txtProxyPort.TextLength > 0 Then

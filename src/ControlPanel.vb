@@ -164,7 +164,7 @@ Public Class ControlPanel
 
     End Sub
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles btnLogin.Click
+    Private Sub btnLogin_Click(sender As Object, e As EventArgs) Handles btnLogin.Click
         Login.Show()
     End Sub
 
