@@ -459,8 +459,8 @@ Public Class ControlPanel
     End Sub
 
     Private Sub UninstallToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UninstallToolStripMenuItem.Click
-        Dim ButtonPressed As String
-        ButtonPressed = MsgBox("Are you sure you want to uninstall?", 1, "Uninstall MELMERIO Tools")
+        Dim ButtonPressed As MsgBoxResult
+        ButtonPressed = MsgBox("Are you sure you want to uninstall?", MsgBoxStyle.OKCancel, "Uninstall MELMERIO Tools")
         If ButtonPressed = vbOK Then
             DisableAllButtons()
             Dim UninstallFailed As Boolean = False
