@@ -133,6 +133,7 @@ Public Class SiteTests
         Using running = Process.Start(excel, "30"), answers As New MsgBoxAnswers
             Forms.ControlPanel.btnInstall.PerformClick()
             running.Kill()
+            running.WaitForExit()
             Assert.Equal({"Please close Microsoft Excel before installing MELMERIO Tools"}, answers.Texts)
         End Using
         Assert.False(Directory.Exists(InstallFolder))
